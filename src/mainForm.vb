@@ -375,9 +375,9 @@ Public Class mainForm
         CheckSmartActiveHours()
     End Sub
     ''' <summary>
-    ''' The "Not Found!" branch depends on the Tcpip Interfaces key, not on the Windows Update key
-    ''' the value is read from. When SmartActiveHoursState is absent, the default "0" matches
-    ''' neither branch and the display is left unchanged.
+    ''' "Not Found!" shows when the Windows Update key the value is read from is absent. When
+    ''' SmartActiveHoursState is absent, the default "0" matches neither branch and the display is
+    ''' left unchanged.
     ''' </summary>
     Private Sub CheckSmartActiveHours()
 
@@ -390,7 +390,7 @@ Public Class mainForm
         Dim pathKey As String = keyPath + strKey2
         Dim targetKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey(strKey2)
 
-        If Not objKey Is Nothing Then
+        If Not targetKey Is Nothing Then
             valueSmartActiveHoursState = My.Computer.Registry.GetValue(pathKey, "SmartActiveHoursState", "0")
             ' Registry 1 maps to slider 0 (Enabled) and registry 2 maps to slider 1 (Disabled).
             ' The change handler writes back the reverse mapping.
@@ -401,7 +401,7 @@ Public Class mainForm
                 Me.tboxSmartActiveHoursState.Text = "Disabled"
                 Me.tbSmartActiveHoursState.Value = 1
             End If
-        ElseIf objKey Is Nothing Then
+        ElseIf targetKey Is Nothing Then
             Me.tboxSmartActiveHoursState.Text = "Not Found!"
         End If
 
