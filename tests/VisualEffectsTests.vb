@@ -40,8 +40,6 @@ Partial Public Class MainFormTests
         Shown()
         Registry.SetValue(VisualEffectsKey, "VisualFXSetting", 2)
         Registry.SetValue(DesktopKey, "UserPreferencesMask", New Byte() {1})
-        form.rbBA.Checked = True
-        form.rbBA.Checked = False
 
         form.btnChangeVisual.PerformClick()
 
