@@ -22,9 +22,9 @@ Public Class mainForm
 
     ''' <summary>
     ''' This check also writes. Any interface key lacking TcpAckFrequency or TCPNoDelay gets the
-    ''' missing value set to "1". It runs on form load too, so opening the form can change the
-    ''' registry. The slider and text box show the last interface in subkey order, not a summary of
-    ''' all of them.
+    ''' missing value set to the DWORD 1. It runs on form load too, so opening the form can change
+    ''' the registry. The slider and text box show the last interface in subkey order, not a summary
+    ''' of all of them.
     ''' </summary>
     Function GetStatusNetworkCreate()
 
@@ -33,6 +33,7 @@ Public Class mainForm
         Dim objKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey(strKey)
         ' objKey is Nothing if the Interfaces key cannot be opened, and this call then throws.
         Dim subKeys As String() = objKey.GetSubKeyNames()
+        objKey.Close()
         Dim strKeyPath As New Collection
 
         For i = 0 To subKeys.Length - 1
@@ -53,27 +54,26 @@ Public Class mainForm
                 ' Each test reads as (value = "Nothing") = True. The branches cover both missing,
                 ' only TcpAckFrequency missing, only TCPNoDelay missing, and both present.
                 If valueTcpAckFrequency = "Nothing" = True And valueTCPNoDelay = "Nothing" = True Then
-                    My.Computer.Registry.SetValue(globalKey, "TcpAckFrequency", "1")
-                    My.Computer.Registry.SetValue(globalKey, "TCPNoDelay", "1")
+                    My.Computer.Registry.SetValue(globalKey, "TcpAckFrequency", 1)
+                    My.Computer.Registry.SetValue(globalKey, "TCPNoDelay", 1)
                     valueTcpAckFrequency = My.Computer.Registry.GetValue(globalKey, "TcpAckFrequency", "Nothing")
                     valueTCPNoDelay = My.Computer.Registry.GetValue(globalKey, "TCPNoDelay", "Nothing")
                     tbInput3.Text = "Disabled"
                     tbRange3.Value = CInt(valueTcpAckFrequency)
                 ElseIf valueTcpAckFrequency = "Nothing" = True And valueTCPNoDelay = "Nothing" = False Then
-                    My.Computer.Registry.SetValue(globalKey, "TcpAckFrequency", "1")
+                    My.Computer.Registry.SetValue(globalKey, "TcpAckFrequency", 1)
                     valueTcpAckFrequency = My.Computer.Registry.GetValue(globalKey, "TcpAckFrequency", "Nothing")
                     valueTCPNoDelay = My.Computer.Registry.GetValue(globalKey, "TCPNoDelay", "Nothing")
                     tbInput3.Text = "Disabled"
                     tbRange3.Value = CInt(valueTcpAckFrequency)
                 ElseIf valueTcpAckFrequency = "Nothing" = False And valueTCPNoDelay = "Nothing" = True Then
-                    My.Computer.Registry.SetValue(globalKey, "TCPNoDelay", "1")
+                    My.Computer.Registry.SetValue(globalKey, "TCPNoDelay", 1)
                     valueTcpAckFrequency = My.Computer.Registry.GetValue(globalKey, "TcpAckFrequency", "Nothing")
                     valueTCPNoDelay = My.Computer.Registry.GetValue(globalKey, "TCPNoDelay", "Nothing")
                     tbInput3.Text = "Disabled"
-                    ' Here TcpAckFrequency was already present and is not rewritten, so its stored
-                    ' value reaches the slider. tbRange3 has Maximum = 1, so anything other than 0
-                    ' or 1 throws on assignment, and a non-numeric value fails in CInt first.
-                    tbRange3.Value = CInt(valueTcpAckFrequency)
+                    ' TcpAckFrequency was already present and is kept; the slider takes the
+                    ' TCPNoDelay just written, matching "Disabled".
+                    tbRange3.Value = CInt(valueTCPNoDelay)
 
                 Else
                     Dim currentTcpAckFrequency As String = My.Computer.Registry.GetValue(globalKey, "TcpAckFrequency", "Nothing")
@@ -91,13 +91,14 @@ Public Class mainForm
 
                 End If
 
+                objKey1.Close()
             End If
         Next
 
     End Function
 
     ''' <summary>
-    ''' Writes the slider's number as a string to both values on every interface subkey that opens
+    ''' Writes the slider's number as a DWORD to both values on every interface subkey that opens
     ''' for writing. 1 is shown as Disabled and 0 as Enabled.
     ''' </summary>
     Function ChangeNetwork()
@@ -105,6 +106,7 @@ Public Class mainForm
         Dim strKey As String = strKey1
         Dim objKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey(strKey)
         Dim subKeys As String() = objKey.GetSubKeyNames()
+        objKey.Close()
         Dim strKeyPath As New Collection
 
         For i = 0 To subKeys.Length - 1
@@ -118,8 +120,9 @@ Public Class mainForm
                 globalKey = "HKEY_LOCAL_MACHINE\" & path
                 ' Both values always get the same number, which keeps them in one of the two
                 ' states GetStatusNetworkCreate can display.
-                My.Computer.Registry.SetValue(globalKey, "TcpAckFrequency", Me.tbRange3.Value.ToString())
-                My.Computer.Registry.SetValue(globalKey, "TCPNoDelay", Me.tbRange3.Value.ToString())
+                My.Computer.Registry.SetValue(globalKey, "TcpAckFrequency", Me.tbRange3.Value)
+                My.Computer.Registry.SetValue(globalKey, "TCPNoDelay", Me.tbRange3.Value)
+                objKey1.Close()
             End If
         Next
     End Function

@@ -68,6 +68,13 @@ Partial Public Class MainFormTests
             Function(key) $"{key.GetValue("TcpAckFrequency")}/{key.GetValue("TCPNoDelay")}").ToArray()
     End Function
 
+    ''' <summary>The kinds that TcpAckFrequency and TCPNoDelay have on the interface keys.</summary>
+    Private Shared Function NagleKinds() As RegistryValueKind()
+        Dim interfaces = Registry.LocalMachine.OpenSubKey(InterfacesKey)
+        Return interfaces.GetSubKeyNames().Select(Function(name) interfaces.OpenSubKey(name)).SelectMany(
+            Function(key) {key.GetValueKind("TcpAckFrequency"), key.GetValueKind("TCPNoDelay")}).Distinct().ToArray()
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         If form IsNot Nothing Then form.Dispose()
     End Sub
@@ -83,6 +90,7 @@ Partial Public Class MainFormTests
         Assert.Equal("Disabled", form.tbInput3.Text)
         Assert.Equal(1, form.tbRange3.Value)
         Assert.Equal({"1/1", "1/1"}, Nagle())
+        Assert.Equal({RegistryValueKind.DWord}, NagleKinds())
         Assert.Equal("Enabled", form.tboxSmartActiveHoursState.Text)
     End Sub
 

@@ -1,3 +1,5 @@
+Imports Microsoft.Win32
+
 Partial Public Class MainFormTests
     ''' <summary>Sets the Nagle values as SetNagle does, clicks Check and returns the text and slider.</summary>
     Private Function NetworkChecked(ackFrequency As String, noDelay As String) As String
@@ -21,8 +23,10 @@ Partial Public Class MainFormTests
 
         Assert.Equal("Disabled 1", NetworkChecked(Nothing, "0"))
         Assert.Equal({"1/0", "1/0"}, Nagle())
-        Assert.Equal("Disabled 0", NetworkChecked("0", Nothing))
+        Assert.Equal("Disabled 1", NetworkChecked("0", Nothing))
         Assert.Equal({"0/1", "0/1"}, Nagle())
+        Assert.Equal("Disabled 1", NetworkChecked("2", Nothing))
+        Assert.Equal({"2/1", "2/1"}, Nagle())
     End Sub
 
     <Fact>
@@ -44,5 +48,6 @@ Partial Public Class MainFormTests
         form.btnChangeNetwork.PerformClick()
 
         Assert.Equal({"0/0", "0/0"}, Nagle())
+        Assert.Equal({RegistryValueKind.DWord}, NagleKinds())
     End Sub
 End Class
