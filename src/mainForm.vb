@@ -216,11 +216,9 @@ Public Class mainForm
 
         If comboxPowerPlan.Text = "Default" Then
             Dim strKey As String = "SOFTWARE\Policies\Microsoft\Power\PowerSettings"
-            ' OpenSubKey returns Nothing when this policy key does not exist, and DeleteValue
-            ' throws if ActivePowerScheme is absent. "Default" only succeeds when both are
-            ' present.
+            ' Without this policy key or its ActivePowerScheme there is no policy to remove.
             Dim objKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey(strKey, True)
-            objKey.DeleteValue("ActivePowerScheme")
+            If Not objKey Is Nothing Then objKey.DeleteValue("ActivePowerScheme", False)
 
         ElseIf comboxPowerPlan.Text = "Auto(Balanced)" Then
             ' powercfg /S activates the scheme whose GUID follows. The branches below differ only

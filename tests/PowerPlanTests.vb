@@ -31,10 +31,15 @@ Partial Public Class MainFormTests
     End Sub
 
     <Fact>
-    Public Sub PowerPlanDefaultThrowsWithoutThePolicyKey()
+    Public Sub PowerPlanDefaultLeavesAMissingPolicyKeyOrSchemeMissing()
         Registry.LocalMachine.DeleteSubKeyTree(PowerPolicyKey, False)
         Shown().comboxPowerPlan.SelectedItem = "Default"
 
-        Assert.Throws(Of NullReferenceException)(Sub() form.btnChangePP.PerformClick())
+        form.btnChangePP.PerformClick()
+        Assert.Null(Registry.LocalMachine.OpenSubKey(PowerPolicyKey))
+
+        Registry.LocalMachine.CreateSubKey(PowerPolicyKey)
+        form.btnChangePP.PerformClick()
+        Assert.Empty(Registry.LocalMachine.OpenSubKey(PowerPolicyKey).GetValueNames())
     End Sub
 End Class
