@@ -409,7 +409,7 @@ Public Class mainForm
     End Sub
 
     ''' <summary>
-    ''' Writes "1" or "2" as strings. The key is under HKEY_LOCAL_MACHINE, so this needs
+    ''' Writes 1 or 2 as a DWORD. The key is under HKEY_LOCAL_MACHINE, so this needs
     ''' administrator rights.
     ''' </summary>
     Private Sub btnChangeSmartActiveHoursState_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnChangeSmartActiveHoursState.Click
@@ -419,9 +419,9 @@ Public Class mainForm
 
         ' Slider 1 writes 2 and slider 0 writes 1, matching what CheckSmartActiveHours reads back.
         If Me.tbSmartActiveHoursState.Value = 1 Then
-            My.Computer.Registry.SetValue(pathKey, "SmartActiveHoursState", 2.ToString())
+            My.Computer.Registry.SetValue(pathKey, "SmartActiveHoursState", 2)
         ElseIf Me.tbSmartActiveHoursState.Value = 0 Then
-            My.Computer.Registry.SetValue(pathKey, "SmartActiveHoursState", 1.ToString())
+            My.Computer.Registry.SetValue(pathKey, "SmartActiveHoursState", 1)
         End If
     End Sub
 

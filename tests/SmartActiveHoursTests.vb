@@ -26,10 +26,10 @@ Partial Public Class MainFormTests
 
         form.tbSmartActiveHoursState.Value = 1
         form.btnChangeSmartActiveHoursState.PerformClick()
-        Assert.Equal("2", Registry.GetValue(WindowsUpdateKey, "SmartActiveHoursState", Nothing))
+        Assert.Equal(Of Object)(2, Registry.GetValue(WindowsUpdateKey, "SmartActiveHoursState", Nothing))
 
         form.tbSmartActiveHoursState.Value = 0
         form.btnChangeSmartActiveHoursState.PerformClick()
-        Assert.Equal("1", Registry.GetValue(WindowsUpdateKey, "SmartActiveHoursState", Nothing))
+        Assert.Equal(Of Object)(1, Registry.GetValue(WindowsUpdateKey, "SmartActiveHoursState", Nothing))
     End Sub
 End Class
