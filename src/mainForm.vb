@@ -437,7 +437,7 @@ Public Class mainForm
 
     ''' <summary>
     ''' Restores the two curve values only. Unlike the 1-to-1 variants, it leaves MouseSensitivity
-    ''' and the .DEFAULT speed and thresholds as they are.
+    ''' and the speed and thresholds as they are.
     ''' </summary>
     Function ChangeDefaultMouseAccel()
         Dim mouseSpeedXCurveLoc As String = "0000000000000000156e000000000000004001000000000029dc0300000000000000280000000000"
@@ -468,16 +468,15 @@ Public Class mainForm
         Dim strXCurve = Hex2Byte(strXSpeed)
         Dim strYCurve = Hex2Byte(strYSpeed)
 
-        ' Sensitivity and curves go to HKEY_CURRENT_USER. MouseSpeed and the two thresholds below
-        ' go to HKEY_USERS\.DEFAULT instead. The Integer values are stored as DWORDs and the byte
-        ' arrays as binary.
+        ' All six values go to HKEY_CURRENT_USER. The Integer values are stored as DWORDs and the
+        ' byte arrays as binary.
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseSensitivity", 10)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseXCurve", strXCurve)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseYCurve", strYCurve)
         'Disable pointer precision "Enhance pointer precision" | Turn off
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseSpeed", 0)
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseThreshold1", 0)
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseThreshold2", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseSpeed", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseThreshold1", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseThreshold2", 0)
     End Function
 
     Function ChangeOneToOne125()
@@ -495,9 +494,9 @@ Public Class mainForm
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseXCurve", strXCurve)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseYCurve", strYCurve)
         'Disable pointer precision "Enhance pointer precision" | Turn off
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseSpeed", 0)
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseThreshold1", 0)
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseThreshold2", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseSpeed", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseThreshold1", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseThreshold2", 0)
 
     End Function
 
@@ -515,9 +514,9 @@ Public Class mainForm
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseXCurve", strXCurve)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseYCurve", strYCurve)
         'Disable pointer precision "Enhance pointer precision" | Turn off
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseSpeed", 0)
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseThreshold1", 0)
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseThreshold2", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseSpeed", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseThreshold1", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseThreshold2", 0)
 
     End Function
 
@@ -536,9 +535,9 @@ Public Class mainForm
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseXCurve", strXCurve)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseYCurve", strYCurve)
         'Disable pointer precision "Enhance pointer precision" | Turn off
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseSpeed", 0)
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseThreshold1", 0)
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseThreshold2", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseSpeed", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseThreshold1", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseThreshold2", 0)
     End Function
 
     Function ChangeOneToOne200()
@@ -555,9 +554,9 @@ Public Class mainForm
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseXCurve", strXCurve)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseYCurve", strYCurve)
         'Disable pointer precision "Enhance pointer precision" | Turn off
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseSpeed", 0)
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseThreshold1", 0)
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseThreshold2", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseSpeed", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseThreshold1", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseThreshold2", 0)
     End Function
 
     Function ChangeOneToOne225()
@@ -574,9 +573,9 @@ Public Class mainForm
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseXCurve", strXCurve)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseYCurve", strYCurve)
         'Disable pointer precision "Enhance pointer precision" | Turn off
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseSpeed", 0)
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseThreshold1", 0)
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseThreshold2", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseSpeed", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseThreshold1", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseThreshold2", 0)
 
 
     End Function
@@ -595,9 +594,9 @@ Public Class mainForm
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseXCurve", strXCurve)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseYCurve", strYCurve)
         'Disable pointer precision "Enhance pointer precision" | Turn off
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseSpeed", 0)
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseThreshold1", 0)
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseThreshold2", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseSpeed", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseThreshold1", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseThreshold2", 0)
     End Function
 
 
@@ -614,9 +613,9 @@ Public Class mainForm
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseSensitivity", 10)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseXCurve", strXCurve)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseYCurve", strYCurve)
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseSpeed", 0)
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseThreshold1", 0)
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseThreshold2", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseSpeed", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseThreshold1", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseThreshold2", 0)
     End Function
 
     Function ChangeOneToOne350()
@@ -633,9 +632,9 @@ Public Class mainForm
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseXCurve", strXCurve)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseYCurve", strYCurve)
         'Disable pointer precision "Enhance pointer precision" | Turn off
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseSpeed", 0)
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseThreshold1", 0)
-        My.Computer.Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Mouse", "MouseThreshold2", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseSpeed", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseThreshold1", 0)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseThreshold2", 0)
     End Function
 
 

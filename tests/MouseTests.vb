@@ -3,7 +3,6 @@ Imports Microsoft.Win32
 
 Partial Public Class MainFormTests
     Const MouseKey As String = "HKEY_CURRENT_USER\Control Panel\Mouse"
-    Const DefaultMouseKey As String = "HKEY_USERS\.DEFAULT\Control Panel\Mouse"
 
     ''' <summary>Sets every mouse value to 1, chooses the text and clicks Change; returns its messages.</summary>
     Private Function MouseChanged(text As String) As List(Of String)
@@ -11,16 +10,16 @@ Partial Public Class MainFormTests
         Registry.SetValue(MouseKey, "SmoothMouseXCurve", New Byte() {1})
         Registry.SetValue(MouseKey, "SmoothMouseYCurve", New Byte() {1})
         For Each name In {"MouseSpeed", "MouseThreshold1", "MouseThreshold2"}
-            Registry.SetValue(DefaultMouseKey, name, 1)
+            Registry.SetValue(MouseKey, name, 1)
         Next
         Shown().cboxMouse.Text = text
         Return Answered(AddressOf form.btnMouseChange.PerformClick)
     End Function
 
-    ''' <summary>MouseSensitivity, both curves, then .DEFAULT's MouseSpeed and thresholds.</summary>
+    ''' <summary>MouseSensitivity, both curves, MouseSpeed and the two thresholds.</summary>
     Private Shared Function Mouse() As Object()
         Return {Registry.GetValue(MouseKey, "MouseSensitivity", Nothing), Registry.GetValue(MouseKey, "SmoothMouseXCurve", Nothing), Registry.GetValue(MouseKey, "SmoothMouseYCurve", Nothing),
-                Registry.GetValue(DefaultMouseKey, "MouseSpeed", Nothing), Registry.GetValue(DefaultMouseKey, "MouseThreshold1", Nothing), Registry.GetValue(DefaultMouseKey, "MouseThreshold2", Nothing)}
+                Registry.GetValue(MouseKey, "MouseSpeed", Nothing), Registry.GetValue(MouseKey, "MouseThreshold1", Nothing), Registry.GetValue(MouseKey, "MouseThreshold2", Nothing)}
     End Function
 
     <Fact>
