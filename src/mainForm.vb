@@ -168,8 +168,7 @@ Public Class mainForm
         Dim perform As String = "9012038010000000"
         Dim fxSetVal As String = ""
         Dim bVis As Integer = 0
-        ' With no radio button checked, fxSetVal stays empty. The byte array then comes out empty
-        ' and VisualFXSetting is written as 0.
+        ' With no radio button checked, fxSetVal stays empty and nothing is written.
         If rbLet.Checked = True Then
             fxSetVal = appreaceTransca
             bVis = 0
@@ -183,6 +182,7 @@ Public Class mainForm
             fxSetVal = perform
             bVis = 3
         End If
+        If fxSetVal = "" Then Exit Function
 
         ' ---- Convert Hex String To Byte Array
 

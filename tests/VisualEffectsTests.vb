@@ -36,14 +36,14 @@ Partial Public Class MainFormTests
     End Sub
 
     <Fact>
-    Public Sub VisualChangeWithNoButtonCheckedWritesZeroAndAnEmptyMask()
+    Public Sub VisualChangeWithNoButtonCheckedWritesNothing()
         Shown()
         Registry.SetValue(VisualEffectsKey, "VisualFXSetting", 2)
         Registry.SetValue(DesktopKey, "UserPreferencesMask", New Byte() {1})
 
         form.btnChangeVisual.PerformClick()
 
-        Assert.Equal(0, Registry.GetValue(VisualEffectsKey, "VisualFXSetting", Nothing))
-        Assert.Equal(New Byte() {}, Registry.GetValue(DesktopKey, "UserPreferencesMask", Nothing))
+        Assert.Equal(2, Registry.GetValue(VisualEffectsKey, "VisualFXSetting", Nothing))
+        Assert.Equal(New Byte() {1}, Registry.GetValue(DesktopKey, "UserPreferencesMask", Nothing))
     End Sub
 End Class
