@@ -443,11 +443,8 @@ Public Class mainForm
         Dim mouseSpeedXCurveLoc As String = "0000000000000000156e000000000000004001000000000029dc0300000000000000280000000000"
         Dim mouseSpeedYCurveLoc As String = "0000000000000000fd11010000000000002404000000000000fc12000000000000c0bb0100000000"
 
-        Dim strXSpeed As String = mouseSpeedXCurveLoc
-        Dim strYSpeed As String = mouseSpeedYCurveLoc
-
-        Dim strXCurve = Hex2Byte(strXSpeed)
-        Dim strYCurve = Hex2Byte(strYSpeed)
+        Dim strXCurve = Hex2Byte(mouseSpeedXCurveLoc)
+        Dim strYCurve = Hex2Byte(mouseSpeedYCurveLoc)
 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseXCurve", strXCurve)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseYCurve", strYCurve)
@@ -462,11 +459,8 @@ Public Class mainForm
         Dim mouseXCurveLoc As String = "0000000000000000C0CC0C0000000000809919000000000040662600000000000033330000000000"
         Dim mouseYCurveLoc As String = "0000000000000000000038000000000000007000000000000000A800000000000000E00000000000"
 
-        Dim strXSpeed As String = mouseXCurveLoc
-        Dim strYSpeed As String = mouseYCurveLoc
-
-        Dim strXCurve = Hex2Byte(strXSpeed)
-        Dim strYCurve = Hex2Byte(strYSpeed)
+        Dim strXCurve = Hex2Byte(mouseXCurveLoc)
+        Dim strYCurve = Hex2Byte(mouseYCurveLoc)
 
         ' All six values go to HKEY_CURRENT_USER. The Integer values are stored as DWORDs and the
         ' byte arrays as binary.
@@ -484,11 +478,8 @@ Public Class mainForm
         Dim mouseXCurveLoc As String = "00000000000000000000100000000000000020000000000000003000000000000000400000000000"
         Dim mouseYCurveLoc As String = "0000000000000000000038000000000000007000000000000000A800000000000000E00000000000"
 
-        Dim strXSpeed As String = mouseXCurveLoc
-        Dim strYSpeed As String = mouseYCurveLoc
-
-        Dim strXCurve = Hex2Byte(strXSpeed)
-        Dim strYCurve = Hex2Byte(strYSpeed)
+        Dim strXCurve = Hex2Byte(mouseXCurveLoc)
+        Dim strYCurve = Hex2Byte(mouseYCurveLoc)
 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseSensitivity", 10)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseXCurve", strXCurve)
@@ -504,11 +495,8 @@ Public Class mainForm
         Dim mouseXCurveLoc As String = "0000000000000000303313000000000060662600000000009099390000000000C0CC4C0000000000"
         Dim mouseYCurveLoc As String = "0000000000000000000038000000000000007000000000000000A800000000000000E00000000000"
 
-        Dim strXSpeed As String = mouseXCurveLoc
-        Dim strYSpeed As String = mouseYCurveLoc
-
-        Dim strXCurve = Hex2Byte(strXSpeed)
-        Dim strYCurve = Hex2Byte(strYSpeed)
+        Dim strXCurve = Hex2Byte(mouseXCurveLoc)
+        Dim strYCurve = Hex2Byte(mouseYCurveLoc)
 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseSensitivity", 10)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseXCurve", strXCurve)
@@ -525,11 +513,8 @@ Public Class mainForm
         Dim mouseXCurveLoc As String = "00000000000000006066160000000000C0CC2C000000000020334300000000008099590000000000"
         Dim mouseYCurveLoc As String = "0000000000000000000038000000000000007000000000000000A800000000000000E00000000000"
 
-        Dim strXSpeed As String = mouseXCurveLoc
-        Dim strYSpeed As String = mouseYCurveLoc
-
-        Dim strXCurve = Hex2Byte(strXSpeed)
-        Dim strYCurve = Hex2Byte(strYSpeed)
+        Dim strXCurve = Hex2Byte(mouseXCurveLoc)
+        Dim strYCurve = Hex2Byte(mouseYCurveLoc)
 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseSensitivity", 10)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseXCurve", strXCurve)
@@ -544,11 +529,8 @@ Public Class mainForm
         Dim mouseXCurveLoc As String = "000000000000000090991900000000002033330000000000B0CC4C00000000004066660000000000"
         Dim mouseYCurveLoc As String = "0000000000000000000038000000000000007000000000000000A800000000000000E00000000000"
 
-        Dim strXSpeed As String = mouseXCurveLoc
-        Dim strYSpeed As String = mouseYCurveLoc
-
-        Dim strXCurve = Hex2Byte(strXSpeed)
-        Dim strYCurve = Hex2Byte(strYSpeed)
+        Dim strXCurve = Hex2Byte(mouseXCurveLoc)
+        Dim strYCurve = Hex2Byte(mouseYCurveLoc)
 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseSensitivity", 10)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseXCurve", strXCurve)
@@ -563,11 +545,8 @@ Public Class mainForm
         Dim mouseXCurveLoc As String = "0000000000000000C0CC1C0000000000809939000000000040665600000000000033730000000000"
         Dim mouseYCurveLoc As String = "0000000000000000000038000000000000007000000000000000A800000000000000E00000000000"
 
-        Dim strXSpeed As String = mouseXCurveLoc
-        Dim strYSpeed As String = mouseYCurveLoc
-
-        Dim strXCurve = Hex2Byte(strXSpeed)
-        Dim strYCurve = Hex2Byte(strYSpeed)
+        Dim strXCurve = Hex2Byte(mouseXCurveLoc)
+        Dim strYCurve = Hex2Byte(mouseYCurveLoc)
 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseSensitivity", 10)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseXCurve", strXCurve)
@@ -584,11 +563,8 @@ Public Class mainForm
         Dim mouseXCurveLoc As String = "00000000000000000000200000000000000040000000000000006000000000000000800000000000"
         Dim mouseYCurveLoc As String = "0000000000000000000038000000000000007000000000000000A800000000000000E00000000000"
 
-        Dim strXSpeed As String = mouseXCurveLoc
-        Dim strYSpeed As String = mouseYCurveLoc
-
-        Dim strXCurve = Hex2Byte(strXSpeed)
-        Dim strYCurve = Hex2Byte(strYSpeed)
+        Dim strXCurve = Hex2Byte(mouseXCurveLoc)
+        Dim strYCurve = Hex2Byte(mouseYCurveLoc)
 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseSensitivity", 10)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseXCurve", strXCurve)
@@ -604,11 +580,8 @@ Public Class mainForm
         Dim mouseXCurveLoc As String = "00000000000000006066260000000000C0CC4C000000000020337300000000008099990000000000"
         Dim mouseYCurveLoc As String = "0000000000000000000038000000000000007000000000000000A800000000000000E00000000000"
 
-        Dim strXSpeed As String = mouseXCurveLoc
-        Dim strYSpeed As String = mouseYCurveLoc
-
-        Dim strXCurve = Hex2Byte(strXSpeed)
-        Dim strYCurve = Hex2Byte(strYSpeed)
+        Dim strXCurve = Hex2Byte(mouseXCurveLoc)
+        Dim strYCurve = Hex2Byte(mouseYCurveLoc)
 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseSensitivity", 10)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseXCurve", strXCurve)
@@ -622,11 +595,8 @@ Public Class mainForm
         Dim mouseXCurveLoc As String = "0000000000000000C0CC2C0000000000809959000000000040668600000000000033B30000000000"
         Dim mouseYCurveLoc As String = "0000000000000000000038000000000000007000000000000000A800000000000000E00000000000"
 
-        Dim strXSpeed As String = mouseXCurveLoc
-        Dim strYSpeed As String = mouseYCurveLoc
-
-        Dim strXCurve = Hex2Byte(strXSpeed)
-        Dim strYCurve = Hex2Byte(strYSpeed)
+        Dim strXCurve = Hex2Byte(mouseXCurveLoc)
+        Dim strYCurve = Hex2Byte(mouseYCurveLoc)
 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "MouseSensitivity", 10)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Mouse", "SmoothMouseXCurve", strXCurve)
