@@ -382,14 +382,10 @@ Public Class mainForm
     ''' </summary>
     Private Sub CheckSmartActiveHours()
 
-        Dim strKey1 As String = "SYSTEM\CurrentControlSet\Services\Tcpip\Parameters\Interfaces"
-        Dim strKey As String = strKey1
-        Dim objKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey(strKey)
-
         Dim keyPath As String = "HKEY_LOCAL_MACHINE\"
-        Dim strKey2 As String = "SOFTWARE\Microsoft\WindowsUpdate\UX\Settings"
-        Dim pathKey As String = keyPath + strKey2
-        Dim targetKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey(strKey2)
+        Dim strKey As String = "SOFTWARE\Microsoft\WindowsUpdate\UX\Settings"
+        Dim pathKey As String = keyPath + strKey
+        Dim targetKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey(strKey)
 
         If Not targetKey Is Nothing Then
             valueSmartActiveHoursState = My.Computer.Registry.GetValue(pathKey, "SmartActiveHoursState", "0")
