@@ -162,48 +162,48 @@ Public Class mainForm
     ''' </summary>
     Function ChangeVisual() As String
 
-        Dim appreaceTransca As String = "9E1E078012000000"
-        Dim appreace As String = "9E3E078012000000"
-        Dim performSmoth As String = "9E12038010000000"
+        Dim appearanceTransca As String = "9E1E078012000000"
+        Dim appearance As String = "9E3E078012000000"
+        Dim performSmooth As String = "9E12038010000000"
         Dim perform As String = "9012038010000000"
-        Dim fxSetVal As String = ""
-        Dim bVis As Integer = 0
-        ' With no radio button checked, fxSetVal stays empty and nothing is written.
+        Dim maskHex As String = ""
+        Dim visualFXSetting As Integer = 0
+        ' With no radio button checked, maskHex stays empty and nothing is written.
         If rbLet.Checked = True Then
-            fxSetVal = appreaceTransca
-            bVis = 0
+            maskHex = appearanceTransca
+            visualFXSetting = 0
         ElseIf rbBA.Checked = True Then
-            fxSetVal = appreace
-            bVis = 1
+            maskHex = appearance
+            visualFXSetting = 1
         ElseIf rbBP.Checked = True Then
-            fxSetVal = performSmoth
-            bVis = 2
+            maskHex = performSmooth
+            visualFXSetting = 2
         ElseIf rbBPF.Checked = True Then
-            fxSetVal = perform
-            bVis = 3
+            maskHex = perform
+            visualFXSetting = 3
         End If
-        If fxSetVal = "" Then Exit Function
+        If maskHex = "" Then Exit Function
 
         ' ---- Convert Hex String To Byte Array
 
-        Dim len As Integer = fxSetVal.Length
+        Dim len As Integer = maskHex.Length
         ' This is the same conversion as Hex2Byte. 16 hex characters give len 16 and max 7, so
         ' eight bytes at indices 0–7.
         Dim max As Integer = len \ 2
         If len Mod 2 = 0 Then
             max -= 1
         Else
-            fxSetVal = "0" & fxSetVal
+            maskHex = "0" & maskHex
         End If
 
-        Dim a(max) As Byte
+        Dim maskBytes(max) As Byte
         For i As Integer = 0 To max
-            a(i) = Convert.ToByte(fxSetVal.Substring(i * 2, 2), 16)
+            maskBytes(i) = Convert.ToByte(maskHex.Substring(i * 2, 2), 16)
         Next
-        ' bVis is an Integer, so it is stored as a DWORD. The byte array on the next line is
-        ' stored as binary.
-        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\VisualEffects", "VisualFXSetting", bVis)
-        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Desktop", "UserPreferencesMask", a)
+        ' visualFXSetting is an Integer, so it is stored as a DWORD. The byte array on the next
+        ' line is stored as binary.
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\VisualEffects", "VisualFXSetting", visualFXSetting)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Desktop", "UserPreferencesMask", maskBytes)
 
     End Function
 
