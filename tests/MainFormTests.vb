@@ -52,9 +52,7 @@ Partial Public Class MainFormTests
 
     ''' <summary>Sets TcpAckFrequency and TCPNoDelay on every interface key; Nothing deletes it.</summary>
     Private Shared Sub SetNagle(ackFrequency As String, noDelay As String)
-        Dim interfaces = Registry.LocalMachine.OpenSubKey(InterfacesKey)
-        For Each name In interfaces.GetSubKeyNames()
-            Dim key = interfaces.OpenSubKey(name, True)
+        For Each key In InterfaceKeys(True)
             For Each value In {New With {.Name = "TcpAckFrequency", .Data = ackFrequency}, New With {.Name = "TCPNoDelay", .Data = noDelay}}
                 If value.Data Is Nothing Then key.DeleteValue(value.Name, False) Else key.SetValue(value.Name, value.Data)
             Next
@@ -63,16 +61,19 @@ Partial Public Class MainFormTests
 
     ''' <summary>"TcpAckFrequency/TCPNoDelay" of each interface key.</summary>
     Private Shared Function Nagle() As String()
-        Dim interfaces = Registry.LocalMachine.OpenSubKey(InterfacesKey)
-        Return interfaces.GetSubKeyNames().Select(Function(name) interfaces.OpenSubKey(name)).Select(
-            Function(key) $"{key.GetValue("TcpAckFrequency")}/{key.GetValue("TCPNoDelay")}").ToArray()
+        Return InterfaceKeys().Select(Function(key) $"{key.GetValue("TcpAckFrequency")}/{key.GetValue("TCPNoDelay")}").ToArray()
     End Function
 
     ''' <summary>The kinds that TcpAckFrequency and TCPNoDelay have on the interface keys.</summary>
     Private Shared Function NagleKinds() As RegistryValueKind()
-        Dim interfaces = Registry.LocalMachine.OpenSubKey(InterfacesKey)
-        Return interfaces.GetSubKeyNames().Select(Function(name) interfaces.OpenSubKey(name)).SelectMany(
+        Return InterfaceKeys().SelectMany(
             Function(key) {key.GetValueKind("TcpAckFrequency"), key.GetValueKind("TCPNoDelay")}).Distinct().ToArray()
+    End Function
+
+    ''' <summary>Each interface key, in subkey order.</summary>
+    Private Shared Function InterfaceKeys(Optional writable As Boolean = False) As IEnumerable(Of RegistryKey)
+        Dim interfaces = Registry.LocalMachine.OpenSubKey(InterfacesKey)
+        Return interfaces.GetSubKeyNames().Select(Function(name) interfaces.OpenSubKey(name, writable))
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
